@@ -1,0 +1,20 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Class StartTests
+
+    <Fact>
+    Public Sub StartOpensTheMainWindowConnectedOnTheSavedPort()
+        StartProgram()
+        Assert.Equal("AGO-Thermal Control System", Form1.Text)
+        Assert.Equal("Connected on COM3", Form1.stConnection.Text)
+        Assert.Empty(Messages)
+    End Sub
+
+    <Fact>
+    Public Sub AboutOpensItsWindow()
+        StartProgram()
+        Form1.AboutToolStripMenuItem.PerformClick()
+        Assert.True(WindowsApplication1.My.MyProject.Forms.About.Visible)
+        Assert.Equal("AGO-Thermal Control System", WindowsApplication1.My.MyProject.Forms.About.lblTitle.Text)
+    End Sub
+End Class
