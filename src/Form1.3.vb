@@ -31,8 +31,10 @@ Partial Public Class Form1
         Dim MSGboxComPort As MsgBoxStyle = MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2
         Dim MSGComport As String = "No Board Found"
         ComPort = My.Settings.ComPort
+        Sim = If(configmenu.ChkbxSimMode.Checked, "Yes", "No")
 
         If configmenu.ChkbxSimMode.Checked = False Then
+            frmComPortConfig.Show()
 
             Try
                 'Checking to see if any boards were found on the com ports, 
@@ -192,6 +194,7 @@ Partial Public Class Form1
                 End Select
 
             End Try
+            frmComPortConfig.Hide()
 
         Else
 

@@ -8,8 +8,10 @@ Friend Module Driver
     Friend Output As IO.StringWriter
     ''' <summary>The text of every message box that was answered, in order.</summary>
     Friend ReadOnly Messages As New List(Of String)
-    ''' <summary>The button pressed in the next message boxes ("OK", "Yes" or "No").</summary>
+    ''' <summary>The button pressed in the message boxes ("OK", "Yes" or "No").</summary>
     Friend Answer As String = "OK"
+    ''' <summary>Whether a run of the program had to be ended by the test after 10 seconds.</summary>
+    Friend RunTimedOut As Boolean
     Private Answerer As Timer
 
     Friend ReadOnly Property Form1 As Global.WindowsApplication1.Form1
@@ -20,9 +22,11 @@ Friend Module Driver
 
     ''' <summary>
     ''' Closes every form of an earlier test, applies the default settings and the test's own, lets
-    ''' the stand-in board answer with the given readings and shows Form1, which runs Form1_Load.
+    ''' the stand-in board answer with the given readings (Nothing: no board) and shows Form1, which
+    ''' runs Form1_Load; message boxes are answered with the given button. With run, Form1 runs in
+    ''' its own message loop, as the program's Sub Main runs it, until the program ends.
     ''' </summary>
-    Friend Sub StartProgram(Optional ByVal readings As String = "512,480,530", Optional ByVal settings As Action(Of MySettings) = Nothing)
+    Friend Sub StartProgram(Optional ByVal readings As String = "512,480,530", Optional ByVal settings As Action(Of MySettings) = Nothing, Optional ByVal answer As String = "OK", Optional ByVal run As Boolean = False)
         For Each openForm As Form In Application.OpenForms.Cast(Of Form).ToList()
             openForm.Dispose()
         Next
@@ -41,14 +45,26 @@ Friend Module Driver
         Output = New IO.StringWriter()
         Console.SetOut(Output)
         Messages.Clear()
-        Answer = "OK"
+        Driver.Answer = answer
         If Answerer Is Nothing Then
             Answerer = New Timer With {.Interval = 50}
             AddHandler Answerer.Tick, AddressOf AnswerMessageBoxes
             Answerer.Start()
         End If
-        Form1.Show()
-        Application.DoEvents()
+        If run Then
+            RunTimedOut = False
+            Dim limit As New Timer With {.Interval = 10000, .Enabled = True}
+            AddHandler limit.Tick, Sub()
+                                       limit.Stop()
+                                       RunTimedOut = True
+                                       Form1.Close()
+                                   End Sub
+            System.Windows.Forms.Application.Run(Form1)
+            limit.Dispose()
+        Else
+            Form1.Show()
+            Application.DoEvents()
+        End If
     End Sub
 
     ''' <summary>The lines the stand-ins wrote since the last call.</summary>

@@ -4,7 +4,11 @@ Public Class StartTests
 
     <Fact>
     Public Sub StartOpensTheMainWindowConnectedOnTheSavedPort()
-        StartProgram()
+        Dim waitShown As Boolean
+        StartProgram(settings:=Sub(s) AddHandler WindowsApplication1.My.MyProject.Forms.frmComPortConfig.VisibleChanged,
+                                   Sub(form, e) waitShown = waitShown Or CType(form, Form).Visible)
+        Assert.True(waitShown)
+        Assert.False(WindowsApplication1.My.MyProject.Forms.frmComPortConfig.Visible)
         Assert.Equal("AGO-Thermal Control System", Form1.Text)
         Assert.Equal("Connected on COM3", Form1.stConnection.Text)
         Assert.Empty(Messages)
