@@ -319,6 +319,12 @@ Partial Public Class Form1
                 Chart.Chart1.Series(1).BorderWidth = 2
                 Chart.Chart1.Series(2).BorderWidth = 2
                 Try
+                    ' The chart keeps at most 32 points here too, as its own timer does.
+                    If Chart.Chart1.Series(0).Points.Count = 32 Then
+                        Chart.Chart1.Series(0).Points.RemoveAt(0)
+                        Chart.Chart1.Series(1).Points.RemoveAt(0)
+                        Chart.Chart1.Series(2).Points.RemoveAt(0)
+                    End If
                     ' Only series 0 gets an X value. Series 1 and 2 are added by Y alone and line
                     ' up with it by point index, so all three must be added together. The time
                     ' stamp has no seconds, so points within one minute share a label.

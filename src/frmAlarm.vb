@@ -7,6 +7,10 @@ Public Class frmAlarm
 
     Private Sub frmAlarm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer2.Enabled = True
+        ' The pickers start at the time the form was made. Under Mono an edit keeps its fraction
+        ' of a second, and Timer1 matches whole seconds only, so the fraction is dropped here.
+        StartTime.Value = StartTime.Value.AddTicks(-StartTime.Value.Ticks Mod TimeSpan.TicksPerSecond)
+        EndTime.Value = EndTime.Value.AddTicks(-EndTime.Value.Ticks Mod TimeSpan.TicksPerSecond)
     End Sub
 
     Private Sub btnAlarmSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAlarmSet.Click
@@ -46,7 +50,7 @@ Public Class frmAlarm
 
         ' Start fires only on a tick whose current date and time match the picker value.
         If CurrentDateTime = StartTime.Value Then
-            Form1.rbtnAuto.Select()
+            Form1.rbtnAuto.Checked = True
             Form1.lblAlarmON.Visible = False
             Form1.picbxAlarminProgress.Visible = True
             Form1.rbtnOFF.Enabled = False
@@ -64,7 +68,7 @@ Public Class frmAlarm
             Timer1.Enabled = False
             Form1.rbtnOFF.Enabled = True
             Form1.rbtnManual.Enabled = True
-            Form1.rbtnOFF.Select()
+            Form1.rbtnOFF.Checked = True
             StartTime.Enabled = True
             EndTime.Enabled = True
         End If
@@ -84,7 +88,7 @@ Public Class frmAlarm
         Form1.rbtnOFF.Enabled = True
         Form1.rbtnManual.Enabled = True
         Timer1.Enabled = False
-        Form1.rbtnOFF.Select()
+        Form1.rbtnOFF.Checked = True
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click

@@ -75,8 +75,15 @@ Friend Module Driver
     End Function
 
     ''' <summary>Runs a form's private event handler, such as a timer's Tick.</summary>
-    Friend Sub Raise(ByVal target As Object, ByVal handler As String)
-        target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(target, {target, EventArgs.Empty})
+    Friend Sub Raise(ByVal target As Object, ByVal handler As String, Optional ByVal e As EventArgs = Nothing)
+        target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(target, {target, If(e, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>Runs Form1's timer handler the given number of times.</summary>
+    Friend Sub Tick(ByVal handler As String, Optional ByVal times As Integer = 1)
+        For i As Integer = 1 To times
+            Raise(Form1, handler)
+        Next
     End Sub
 
     Private Sub AnswerMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
