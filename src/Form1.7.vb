@@ -357,12 +357,12 @@ Partial Public Class Form1
         End If
 
 
-        Dim filepath As String = "C:\Users\Public\Documents\Northwind\Log.txt"
+        Dim filepath As String = "C:\Users\Public\Documents\LORSAZA\Log.txt"
 
         ' The folder is created on first use, so the log works on a machine where it does not
         ' exist yet.
-        If My.Computer.FileSystem.DirectoryExists("C:\Users\Public\Documents\Northwind") = False Then
-            My.Computer.FileSystem.CreateDirectory("C:\Users\Public\Documents\Northwind")
+        If My.Computer.FileSystem.DirectoryExists("C:\Users\Public\Documents\LORSAZA") = False Then
+            My.Computer.FileSystem.CreateDirectory("C:\Users\Public\Documents\LORSAZA")
         End If
 
         ' The file is created by the first write. No header row is written. The columns are time,

@@ -58,7 +58,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
                 Dim corners(line.Points.Count - 1) As PointF
                 For i As Integer = 0 To line.Points.Count - 1
                     corners(i) = New PointF(CSng(i * (Width - 1) / (line.Points.Count - 1)),
-                                            CSng((high - line.Points(i).YValues(0)) * (Height - 1) / (high - low)))
+                                            CSng(Height * 0.05 + (high - line.Points(i).YValues(0)) * Height * 0.9 / (high - low)))
                 Next
                 Using pen As New Pen(line.Color, Math.Max(1, line.BorderWidth))
                     e.Graphics.DrawLines(pen, corners)
