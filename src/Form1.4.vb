@@ -11,7 +11,7 @@ Partial Public Class Form1
         ' mirrored here. When the simulation warning is visible, the guard is bypassed.
         If stConnection.Text = "Not Connected." And lblSimModeWarning.Visible = False Then
             MsgBox("Not connected. Please connect to Com Port and try again.", MsgBoxStyle.Critical)
-            rbtnOFF.Select()
+            rbtnOFF.Checked = True
         Else
 
             If configmenu.Log.Checked = True And rbtnAuto.Checked = True Then 'If logging is checked on config and auto mode selected, then...
@@ -146,7 +146,7 @@ Partial Public Class Form1
 
         If stConnection.Text = "Not Connected." And lblSimModeWarning.Visible = False Then
             MsgBox("Not connected. Connect to Com Port and try again.", MsgBoxStyle.Critical)
-            rbtnOFF.Select()
+            rbtnOFF.Checked = True
         Else
 
             Timer1.Enabled = True

@@ -226,8 +226,6 @@ Partial Public Class Form1
 
                     NcdComponent1.ProXR.RelayBanks.TurnOffRelay(1)
 
-                    stPrimaryRelays.Text = "Primary Heater OFF"
-
                     If CDbl(lblPrimaryT.Text) <= CDbl(PrimaryC.Text) And stPrimaryRelays.Text <> "Primary Heater OFF" Then
                         If configmenu.chkbxSound.Checked = True Then
                             AxWindowsMediaPlayer2.URL = ResourceFilePathPrefix & "qclick.wav"
@@ -235,6 +233,7 @@ Partial Public Class Form1
 
                         End If
                     End If
+                    stPrimaryRelays.Text = "Primary Heater OFF"
                     If stRelay.Text = "Fans OFF" And stPrimaryRelays.Text = "Primary Heater ON" And stSecondaryRelay.Text = "Secondary Heater OFF" Then
                         picALLOFF.Visible = False
                         picFansONSecondaryON.Visible = False

@@ -598,7 +598,6 @@ Partial Class configmenu
         '
         Me.chkbxSound.AutoSize = True
         Me.chkbxSound.Checked = My.MySettings.Default.Sound
-        Me.chkbxSound.CheckState = System.Windows.Forms.CheckState.Checked
         Me.chkbxSound.DataBindings.Add(New System.Windows.Forms.Binding("Checked", My.MySettings.Default, "Sound", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.chkbxSound.Location = New System.Drawing.Point(313, 322)
         Me.chkbxSound.Name = "chkbxSound"

@@ -240,6 +240,7 @@ Class configmenu
             Form1.picHeatersALLON.Visible = False
 
             Form1.NcdComponent1.ProXR.RelayBanks.TurnOffAllRelays()
+            Form1.AxWindowsMediaPlayer1.Ctlcontrols.stop()
 
             Form1.lblPrimaryTimer.Text = ""
             Form1.lblSecondarytimer.Text = ""

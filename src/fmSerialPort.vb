@@ -39,7 +39,7 @@ Public Class fmSerialPort
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnect.Click
 
         ' OFF mode is selected first, even when simulation mode blocks the connect.
-        Form1.rbtnOFF.Select()
+        Form1.rbtnOFF.Checked = True
         ' Simulation mode is read from the visibility of Form1's warning label.
         If Form1.lblSimModeWarning.Visible = True Then
             MsgBox("You cannot select Com port while in Simulation mode. Please uncheck Simulation mode in the Configuration window.", MsgBoxStyle.Exclamation)
@@ -115,9 +115,9 @@ Public Class fmSerialPort
                         ' This exact text is what the OK button tests for, so keep the two strings
                         ' identical.
                         Form1.stConnection.Text = "Not Connected"
-                        Form1.rbtnOFF.Select()
+                        Form1.rbtnOFF.Checked = True
                         btnConnect.ForeColor = Color.Black
-                        Form1.rbtnOFF.Select()
+                        Form1.rbtnOFF.Checked = True
                         btnConnect.Text = "Connect"
                         MsgBox("Please check your power cable to the TCS Hardware and be sure to uncheck Simulation mode in the Configuration window.", MsgBoxStyle.Exclamation)
                         Exit Sub
@@ -126,7 +126,7 @@ Public Class fmSerialPort
                     ' Unlike the inner Catch, this leaves the output buttons as they were.
                     MsgBox("No connection to the TCS hardware.  Please make sure the USB cable and the power cable is connected to TCS hardware or run TCS in Simulation mode. ", MsgBoxStyle.Critical)
                     Form1.stConnection.Text = "Not Connected"
-                    Form1.rbtnOFF.Select()
+                    Form1.rbtnOFF.Checked = True
                     btnConnect.ForeColor = Color.Black
                 End Try
             Else

@@ -98,6 +98,31 @@ Public Class AutoControlTests
     End Sub
 
     <Fact>
+    Public Sub PrimaryHeaterSwitchedOffByTimer2Clicks()
+        StartProgram("512,530,530")
+        Form1.rbtnAuto.PerformClick()
+        Tick("Timer1_Tick")
+        Tick("Timer2_Tick", 5)
+        Environment.SetEnvironmentVariable("NCD_AD8", "512,480,530")
+        Tick("Timer1_Tick", 6)
+        Tick("Timer3_Tick", 5)
+        TakeOutput()
+        Tick("Timer2_Tick", 5)
+        Assert.Equal({"relay 1 off", "play qclick.wav", "stop"}, TakeOutput().SkipWhile(Function(l) l <> "relay 1 off"))
+    End Sub
+
+    <Fact>
+    Public Sub DisablingTheRunningFansStopsTheirSound()
+        StartProgram("512,440,530")
+        Form1.rbtnAuto.PerformClick()
+        Tick("Timer1_Tick")
+        Tick("Timer2_Tick")
+        Assert.Contains("play fan.wav", TakeOutput())
+        MyProject.Forms.configmenu.ckboxDisableFans.Checked = True
+        Assert.Contains("stop", TakeOutput())
+    End Sub
+
+    <Fact>
     Public Sub SecondaryHeaterRunsItsOnAndOffCycles()
         StartProgram("512,480,530", Sub(s)
                                         s.SecondaryDC = 3
@@ -183,6 +208,17 @@ Public Class AutoControlTests
         Dim nextStart As New MySettings()
         Assert.Equal({"12", "-1.5", "True", "COM3", "True", "30"},
                      {CStr(nextStart.PrimaryDC), CStr(nextStart.T3), CStr(nextStart.AutoStart), nextStart.ComPort, CStr(nextStart.Celsius), CStr(nextStart.FansT1)})
+    End Sub
+
+    <Fact>
+    Public Sub SavedSoundOffHoldsFromTheStart()
+        StartProgram("512,440,530", Sub(s) s.Sound = False)
+        Form1.rbtnAuto.PerformClick()
+        Tick("Timer1_Tick")
+        Tick("Timer2_Tick")
+        Dim lines = TakeOutput()
+        Assert.Contains("relay 0 on", lines)
+        Assert.DoesNotContain(lines, Function(l) l.StartsWith("play"))
     End Sub
 
     <Fact>

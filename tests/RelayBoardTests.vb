@@ -52,6 +52,25 @@ Public Class RelayBoardTests
     End Sub
 
     <Fact>
+    Public Sub ConnectAndTheNotConnectedGuardsFallBackToOff()
+        StartProgram()
+        Form1.rbtnManual.PerformClick()
+        Form1.btnFansON.PerformClick()
+        Form1.SerialToolStripMenuItem.PerformClick()
+        TakeOutput()
+        MyProject.Forms.fmSerialPort.btnConnect.PerformClick()
+        Assert.Equal("all relays off", TakeOutput().First(Function(l) l.Contains("relay")))
+        Assert.True(Form1.rbtnOFF.Checked)
+        Assert.False(Form1.Timer1.Enabled)
+        StartProgram(readings:=Nothing, answer:="Yes")
+        Form1.rbtnManual.PerformClick()
+        Assert.True(Form1.rbtnOFF.Checked)
+        Form1.rbtnAuto.PerformClick()
+        Assert.True(Form1.rbtnOFF.Checked)
+        Assert.Contains("Not connected. Please connect to Com Port and try again.", Messages)
+    End Sub
+
+    <Fact>
     Public Sub DisconnectStopsEveryTimerAndClosesThePort()
         StartProgram()
         Form1.rbtnAuto.PerformClick()
