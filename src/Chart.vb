@@ -36,10 +36,12 @@ Public Class Chart
         time = Format(Now, "h:mm:tt")
         Try
             ' The Y values come from the main screen's label text, so text that cannot be read as
-            ' a number throws and lands in the catch below.
+            ' a number throws and lands in the catch below, before any series gets a point.
+            Dim PrimaryTemp As Double = Form1.PrimaryC.Text
+            Dim SecondaryTemp As Double = Form1.SecondaryC.Text
             Chart1.Series(0).Points.AddXY(time, Form1.AmbientC.Text)
-            Chart1.Series(1).Points.AddY(Form1.PrimaryC.Text)
-            Chart1.Series(2).Points.AddY(Form1.SecondaryC.Text)
+            Chart1.Series(1).Points.AddY(PrimaryTemp)
+            Chart1.Series(2).Points.AddY(SecondaryTemp)
             Chart1.ResetAutoValues()
         Catch ex As Exception
             MsgBox("Temperature range exceeds chart range. Try when the temperature differential of the the Ambient and Primary or Secondary is less than 15F or 9C to display chart.")

@@ -96,10 +96,9 @@ Partial Public Class Form1
 
                     Catch ex As Exception
 
-                        ' Only an empty port list raises the dialog. With ports present but no
-                        ' saved name, a failed open leaves the form unchanged and shows no
-                        ' message.
-                        If configmenu.ChkbxSimMode.Checked = False AndAlso Ports.Length = 0 Then
+                        ' A failed open raises the dialog, whether no ports are listed or no port
+                        ' name is saved.
+                        If configmenu.ChkbxSimMode.Checked = False Then
                             fmSerialPort.Visible = False
                             Dim notfound As String
                             notfound = "Not connected. Select Yes to select Com Port from Configuration Menu and connect to TCS hardware or click No to exit."
@@ -588,9 +587,7 @@ Partial Public Class Form1
         picALLOFF.Visible = True
         picSecondaryHeaterON.Visible = False
         picHeatersALLON.Visible = False
-        ' This call runs outside the Try below, so an exception from it is not caught in this
-        ' handler.
-        NcdComponent1.ProXR.RelayBanks.TurnOffAllRelays()
+        picFansONSecondaryON.Visible = False
         lblPrimaryTimer.Text = ""
         lblSecondarytimer.Text = ""
         btnPrimaryHeaterOFF.Enabled = False
@@ -621,6 +618,7 @@ Partial Public Class Form1
         btnAuxON.Enabled = False
         btnAuxOFF.Enabled = False
         btnAuxOFF.Visible = True
+        btnAuxON.Visible = False
         lblTargetTemperature.Visible = False
         lblHeater.Visible = False
         lblFans.Visible = False
@@ -639,6 +637,8 @@ Partial Public Class Form1
 
 
         Try
+            ' A relay board that cannot be reached lands in the Catch below.
+            NcdComponent1.ProXR.RelayBanks.TurnOffAllRelays()
 
             ' The fan sound is stopped only when sound is enabled. If sound was switched off while
             ' the fans ran, Player1 keeps playing.

@@ -235,6 +235,7 @@ Partial Public Class Form1
             btnAuxON.Enabled = True
             btnAuxOFF.Enabled = True
             btnAuxOFF.Visible = True
+            btnAuxON.Visible = False
 
             lblTargetTemperature.Visible = False
             lblHeater.Visible = False
@@ -405,8 +406,7 @@ Partial Public Class Form1
     Public Sub Pause(ByVal milliseconds As Long)
         Dim ts As TimeSpan = TimeSpan.FromMilliseconds(milliseconds)
 
-        Do
-        Loop While Not _resetEvent.WaitOne(ts)
+        _resetEvent.WaitOne(ts)
 
     End Sub
 

@@ -196,10 +196,10 @@ Partial Public Class Form1
                 Randomize()
 
                 ' Simulated temperatures sit near 301, 300 and 299 K plus up to 1 K of Rnd jitter.
-                ' Here the offsets are always scaled by 0.5555, whatever unit is selected.
-                KA = 301 + (Convert.ToDouble(nmAmbient) * 0.5555) + Rnd()
-                KP = 300 + (Convert.ToDouble(nmPrimary) * 0.5555) + Rnd()
-                KS = 299 + (Convert.ToDouble(nmSecondary) * 0.5555) + Rnd()
+                ' The offsets are scaled as for the real sensors above.
+                KA = 301 + (Convert.ToDouble(nmAmbient) * If(rbtnCelsius.Checked, 1, 0.5555)) + Rnd()
+                KP = 300 + (Convert.ToDouble(nmPrimary) * If(rbtnCelsius.Checked, 1, 0.5555)) + Rnd()
+                KS = 299 + (Convert.ToDouble(nmSecondary) * If(rbtnCelsius.Checked, 1, 0.5555)) + Rnd()
 
             End If
 

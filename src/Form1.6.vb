@@ -322,7 +322,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Counts the off phase. On every PrimaryDCOFF-th tick it switches off a primary heater that is
-    ''' still on while lblPrimaryT exceeds PrimaryC, then passes control back to Timer2.
+    ''' still on, then passes control back to Timer2.
     ''' </summary>
     Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
         Dim PrimaryCTimerCountOFF As Decimal = configmenu.PrimaryDCOFF.Value
@@ -365,9 +365,8 @@ Partial Public Class Form1
             End If
             ' A primary heater switched on at the end of the Timer2 phase stays on through the
             ' Timer3 phase and is switched off here. For example, with PrimaryDCOFF = 4, relay 1
-            ' stays on for four Timer3 ticks, provided lblPrimaryT still exceeds PrimaryC at that
-            ' point.
-            If CDbl(lblPrimaryT.Text) > CDbl(PrimaryC.Text) And stPrimaryRelays.Text = "Primary Heater ON" Then
+            ' stays on for four Timer3 ticks, whether or not the target has been reached.
+            If stPrimaryRelays.Text = "Primary Heater ON" Then
 
                 Try
                     If configmenu.chkbxSound.Checked = True Then

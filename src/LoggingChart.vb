@@ -303,6 +303,7 @@ Public Class LoggingChart
 
                 filename.Close()
             Catch ex As Exception
+                filename.Close()
                 MsgBox("Not enough data!")
                 Me.Close()
             End Try
@@ -322,8 +323,8 @@ Public Class LoggingChart
             Dim DiskName As String
             DestinationFile = "C:\Users\Public\Documents\LORSAZA\Log.txt"
 
-            ' If the log is missing, or the rename throws, the exception is swallowed and the form
-            ' stays open with no message.
+            ' If the log is missing the form stays open with no message. A failed rename shows
+            ' its error.
             If IO.File.Exists(DestinationFile) Then
                 OldFileName = My.Computer.FileSystem.GetName(DestinationFile)
 
@@ -333,8 +334,8 @@ Public Class LoggingChart
                 Dim date1 As String
 
                 result1 = Now
-                time = Mid(TimeOfDay, 1, 2) & Mid(TimeOfDay, 1, 2) & Mid(TimeOfDay, 4, 2) & Mid(TimeOfDay, 7, 2)
-                date1 = Year(Now) & Strings.Right("0" & Month(Now), 2) & time
+                time = Format(TimeOfDay, "HHmmss")
+                date1 = Year(Now) & Strings.Right("0" & Month(Now), 2) & Strings.Right("0" & Now.Day, 2) & time
 
                 ' RenameFile takes a bare name, so the file stays in the same folder. Log.txt
                 ' becomes Log-<stamp>.txt, and a later run of the logger can create a fresh
@@ -346,7 +347,7 @@ Public Class LoggingChart
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 

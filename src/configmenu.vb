@@ -7,9 +7,10 @@ Class configmenu
 
     Private Sub ConfigMenu_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The bindings write to My.Settings on every change, but this is the only place they are
-        ' saved to disk. OK only hides the form, so changes are persisted when the form actually
-        ' closes.
+        ' saved to disk. OK only hides the form, so changes are persisted when the form closes.
+        ' Closed by the user, it is hidden, not disposed: Form1's timers keep reading it.
         My.Settings.Save()
+        e.Cancel = e.CloseReason = CloseReason.UserClosing
         Me.Visible = False
     End Sub
 
@@ -40,7 +41,7 @@ Class configmenu
     Private Sub FansT_MouseCaptureChanged(sender As System.Object, e As System.EventArgs) Handles FansT.MouseCaptureChanged
         lblFansT1.Text = (FansT.Value / 10)
 
-        If FansT.Value - 2 <= PrimaryT.Value Then
+        If FansT.Value - 2 < PrimaryT.Value Then
             If FansT.Value <= 0 Then
                 PrimaryT.Value = 0
             ElseIf FansT.Value > 2 Then
@@ -53,16 +54,16 @@ Class configmenu
         End If
     End Sub
     ''' <summary>
-    ''' Applies the same 0.2 degree rule when the primary slider is released. Unlike the fans
-    ''' handler, fans values of 1 or 2 leave the primary value as it is. It refreshes the fans
-    ''' label, not the primary one; the primary label follows through PrimaryT_ValueChanged.
+    ''' Applies the same 0.2 degree rule when the primary slider is released. As in the fans
+    ''' handler, fans values of 2 or less set the primary to 0. It refreshes the fans label, not
+    ''' the primary one; the primary label follows through PrimaryT_ValueChanged.
     ''' </summary>
     Private Sub PrimaryT_MouseCaptureChanged(sender As System.Object, e As System.EventArgs) Handles PrimaryT.MouseCaptureChanged
 
         lblFansT1.Text = (FansT.Value / 10)
 
-        If FansT.Value - 2 <= PrimaryT.Value Then
-            If FansT.Value <= 0 Then
+        If FansT.Value - 2 < PrimaryT.Value Then
+            If FansT.Value <= 2 Then
                 PrimaryT.Value = 0
             ElseIf FansT.Value > 2 Then
                 MsgBox("The Primary Heater Threshold setting cannot be set higher than Fan Threshold setting to prevent both heaters and fans running at the same time. To increase Primary Heater Threshold setting, first raise the Fan Threshold setting so it is at least .2 degrees higher than the desired Primary Heater Threshold setting.")
@@ -345,7 +346,7 @@ Class configmenu
     Private Sub ckboxDisablePrimaryHeater_CheckStateChanged(sender As Object, e As System.EventArgs)
         Form1.stUpdate.ForeColor = Color.Red
         Form1.stUpdate.Text = "Auto Control initializing...please wait."
-        NcdComponent1.ProXR.RelayBanks.TurnOffAllRelays()
+        Form1.NcdComponent1.ProXR.RelayBanks.TurnOffAllRelays()
 
         Form1.Timer2.Enabled = False
         Form1.Timer3.Enabled = False

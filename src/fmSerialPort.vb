@@ -79,7 +79,7 @@ Public Class fmSerialPort
                         Form1.btnPrimaryHeaterOFF.Visible = True
                         Form1.btnSecondaryHeaterOFF.Visible = True
 
-                        NcdComponent1.ProXR.RelayBanks.TurnOffAllRelays()
+                        Form1.NcdComponent1.ProXR.RelayBanks.TurnOffAllRelays()
 
                         Form1.AmbientC.Enabled = False
                         Form1.stConnection.Visible = True

@@ -8,7 +8,7 @@ Public Class frmAlarm
     Private Sub frmAlarm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer2.Enabled = True
         ' The pickers start at the time the form was made. Under Mono an edit keeps its fraction
-        ' of a second, and Timer1 matches whole seconds only, so the fraction is dropped here.
+        ' of a second, and Timer1 reads the clock in whole seconds, so the fraction is dropped here.
         StartTime.Value = StartTime.Value.AddTicks(-StartTime.Value.Ticks Mod TimeSpan.TicksPerSecond)
         EndTime.Value = EndTime.Value.AddTicks(-EndTime.Value.Ticks Mod TimeSpan.TicksPerSecond)
     End Sub
@@ -48,8 +48,9 @@ Public Class frmAlarm
         Dim CurrentDateTime As String
         CurrentDateTime = Today & " " & TimeOfDay
 
-        ' Start fires only on a tick whose current date and time match the picker value.
-        If CurrentDateTime = StartTime.Value Then
+        ' Start fires on the first tick at or after the picker value. It locks Off, so it fires
+        ' once.
+        If CurrentDateTime >= StartTime.Value And Form1.rbtnOFF.Enabled Then
             Form1.rbtnAuto.Checked = True
             Form1.lblAlarmON.Visible = False
             Form1.picbxAlarminProgress.Visible = True
@@ -59,7 +60,7 @@ Public Class frmAlarm
         End If
         ' Off and Manual are re-enabled before Off is selected, since a disabled button cannot be
         ' selected.
-        If CurrentDateTime = EndTime.Value Then
+        If CurrentDateTime >= EndTime.Value Then
             btnAlarmSet.Show()
             btnAlarmCANCEL.Hide()
             Form1.lblAlarmON.Hide()

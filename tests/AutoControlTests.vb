@@ -98,17 +98,17 @@ Public Class AutoControlTests
     End Sub
 
     <Fact>
-    Public Sub PrimaryHeaterSwitchedOffByTimer2Clicks()
+    Public Sub PrimaryHeaterThatReachedItsTargetGoesOffAtTheEndOfItsOnCycle()
         StartProgram("512,530,530")
         Form1.rbtnAuto.PerformClick()
         Tick("Timer1_Tick")
         Tick("Timer2_Tick", 5)
         Environment.SetEnvironmentVariable("NCD_AD8", "512,480,530")
         Tick("Timer1_Tick", 6)
-        Tick("Timer3_Tick", 5)
         TakeOutput()
-        Tick("Timer2_Tick", 5)
-        Assert.Equal({"relay 1 off", "play qclick.wav", "stop"}, TakeOutput().SkipWhile(Function(l) l <> "relay 1 off"))
+        Tick("Timer3_Tick", 5)
+        Assert.Equal({"stop", "play qclick.wav", "relay 1 off"}, TakeOutput())
+        Assert.Equal("Primary Heater OFF", Form1.stPrimaryRelays.Text)
     End Sub
 
     <Fact>
@@ -198,6 +198,7 @@ Public Class AutoControlTests
     <Fact>
     Public Sub ConfigurationIsSavedWhenItsWindowClosesAndReadBackAtTheNextStart()
         StartProgram()
+        Form1.rbtnAuto.PerformClick()
         Form1.ToolStripMenuItem1.PerformClick()
         Dim config = MyProject.Forms.configmenu
         Assert.True(config.Visible)
@@ -205,6 +206,8 @@ Public Class AutoControlTests
         config.nmSecondary.Value = -1.5D
         config.AutoStart.Checked = True
         config.Close()
+        Tick("Timer2_Tick")
+        Assert.False(config.Visible)
         Dim nextStart As New MySettings()
         Assert.Equal({"12", "-1.5", "True", "COM3", "True", "30"},
                      {CStr(nextStart.PrimaryDC), CStr(nextStart.T3), CStr(nextStart.AutoStart), nextStart.ComPort, CStr(nextStart.Celsius), CStr(nextStart.FansT1)})
@@ -261,6 +264,10 @@ Public Class AutoControlTests
         Assert.Equal(10000, chart.Timer1.Interval)
         Raise(chart, "Timer1_Tick")
         Assert.Equal(32, chart.Chart1.Series(2).Points.Count)
+        Form1.PrimaryC.Text = ""
+        Raise(chart, "Timer1_Tick")
+        Assert.StartsWith("Temperature range exceeds chart range.", Messages.Single())
+        Assert.Equal({31, 31, 31}, chart.Chart1.Series.Select(Function(s) s.Points.Count))
     End Sub
 
     <Fact>
@@ -307,7 +314,7 @@ Public Class AutoControlTests
         Form1.AlarmToolStripMenuItem.PerformClick()
         Dim alarm = MyProject.Forms.frmAlarm
         Dim shownTime = alarm.StartTime.Value
-        Dim start = shownTime.AddSeconds(Math.Ceiling((Now - shownTime).TotalSeconds) + 1)
+        Dim start = shownTime.AddSeconds(Math.Ceiling((Now - shownTime).TotalSeconds) + 1.5)
         alarm.StartTime.Value = start
         alarm.EndTime.Value = start.AddSeconds(2)
         alarm.btnAlarmSet.PerformClick()

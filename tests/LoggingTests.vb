@@ -103,5 +103,7 @@ Public Class LoggingTests
         Assert.False(MyProject.Forms.LoggingChart.Visible)
         Assert.False(IO.File.Exists(LogFile))
         Assert.Equal(12, IO.File.ReadAllLines(Archives().Single()).Length)
+        Dim stamp = Text.RegularExpressions.Regex.Match(Archives().Single(), "Log-(\d{14})\.txt$").Groups(1).Value
+        Assert.InRange(DateTime.ParseExact(stamp, "yyyyMMddHHmmss", Nothing), Now.AddSeconds(-10), Now)
     End Sub
 End Class

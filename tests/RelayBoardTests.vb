@@ -11,10 +11,11 @@ Public Class RelayBoardTests
     End Sub
 
     <Theory>
-    <InlineData("Yes")>
-    <InlineData("No")>
-    Public Sub MissingBoardAsksWhetherToGoOn(ByVal answer As String)
-        StartProgram(readings:=Nothing, answer:=answer, run:=answer = "No")
+    <InlineData("Yes", "COM3")>
+    <InlineData("No", "COM3")>
+    <InlineData("Yes", "")>
+    Public Sub MissingBoardAsksWhetherToGoOn(ByVal answer As String, ByVal comPort As String)
+        StartProgram(readings:=Nothing, settings:=Sub(s) s.ComPort = comPort, answer:=answer, run:=answer = "No")
         Assert.Equal("Not connected. Select Yes to select Com Port from Configuration Menu and connect to TCS hardware or click No to exit.", Messages.Single())
         If answer = "Yes" Then
             Assert.Equal("Not Connected.", Form1.stConnection.Text)
@@ -68,6 +69,11 @@ Public Class RelayBoardTests
         Form1.rbtnAuto.PerformClick()
         Assert.True(Form1.rbtnOFF.Checked)
         Assert.Contains("Not connected. Please connect to Com Port and try again.", Messages)
+        Environment.SetEnvironmentVariable("NCD_AD8", "512,480,530")
+        Form1.SerialToolStripMenuItem.PerformClick()
+        TakeOutput()
+        MyProject.Forms.fmSerialPort.btnConnect.PerformClick()
+        Assert.Equal({"all relays off"}, TakeOutput())
     End Sub
 
     <Fact>
@@ -157,6 +163,24 @@ Public Class RelayBoardTests
         Assert.DoesNotContain({Form1.Timer1, Form1.Timer2, Form1.Timer3, Form1.Timer4, Form1.Timer5, Form1.Timer7}, Function(t) t.Enabled)
         Assert.Contains("all relays off", TakeOutput())
         Assert.Equal("All functions are stopped.", Form1.stUpdate.Text)
+    End Sub
+
+    <Fact>
+    Public Sub OffAndManualShowEveryOutputOff()
+        StartProgram()
+        Form1.rbtnManual.PerformClick()
+        Form1.btnFansON.PerformClick()
+        Form1.btnSecondaryHeaterON.PerformClick()
+        Form1.btnAuxOFF.PerformClick()
+        Form1.rbtnOFF.PerformClick()
+        Dim pictures = {Form1.picFansON, Form1.picFansONSecondaryON, Form1.picSecondaryHeaterON, Form1.picPrimaryHeaterON, Form1.picHeatersALLON, Form1.picALLOFF}
+        Assert.Equal({"picALLOFF"}, pictures.Where(Function(p) p.Visible).Select(Function(p) p.Name))
+        Assert.Equal({False, True}, {Form1.btnAuxON.Visible, Form1.btnAuxOFF.Visible})
+        Form1.rbtnManual.PerformClick()
+        Form1.btnAuxOFF.PerformClick()
+        Form1.rbtnAuto.PerformClick()
+        Form1.rbtnManual.PerformClick()
+        Assert.Equal({False, True}, {Form1.btnAuxON.Visible, Form1.btnAuxOFF.Visible})
     End Sub
 
     <Theory>

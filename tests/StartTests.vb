@@ -15,6 +15,13 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub PauseReturnsAfterItsTime()
+        StartProgram()
+        Dim main = Form1
+        Assert.True(Threading.Tasks.Task.Run(Sub() main.Pause(50)).Wait(5000))
+    End Sub
+
+    <Fact>
     Public Sub AboutOpensItsWindow()
         StartProgram()
         Form1.AboutToolStripMenuItem.PerformClick()
