@@ -328,8 +328,8 @@ Partial Public Class Form1
         Dim ThisSecond As System.DateTime = Now
 
         ' Both strings are overwritten in each unit branch below before they are used.
-        PrimaryCstring = IsNothing
-        SecondaryCstring = IsNothing
+        PrimaryCstring = EmptyText
+        SecondaryCstring = EmptyText
 
         If rbtnCelsius.Checked() = True Then
 

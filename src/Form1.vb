@@ -35,7 +35,7 @@ Partial Public Class Form1
     Private buffer3 As String
     Private k4a As Double, k4b As Double, k4c As Double, k4d As Double
     Private Sim As String
-    Private _IsNothing As String            'this is just used when the program is closing
+    Private _EmptyText As String            'backs EmptyText, never set
     Private ResourceFilePathPrefix As String
     Private timercountmain As Integer
     Private AJ1 As Double, AJ2 As Double, AJ3 As Double, AJ4 As Double, AJ5 As Double, AJ6 As Double
