@@ -393,14 +393,14 @@ Partial Public Class Form1
         frmAlarm.Show()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAuxON.Click
+    Private Sub btnAuxON_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAuxON.Click
         btnAuxON.Visible = False
         btnAuxON.Enabled = False
         btnAuxOFF.Visible = True
         NcdComponent1.ProXR.RelayBanks.TurnOffRelayInBank(3, 1)
     End Sub
 
-    Private Sub btnOFF_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAuxOFF.Click
+    Private Sub btnAuxOFF_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAuxOFF.Click
         btnAuxON.Visible = True
         btnAuxON.Enabled = True
         btnAuxOFF.Visible = False

@@ -17,7 +17,7 @@ Class configmenu
     ''' <summary>
     ''' Hiding keeps this instance and its bound values for the next time it is shown.
     ''' </summary>
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles btnOK.Click
+    Private Sub btnOK_Click(sender As System.Object, e As System.EventArgs) Handles btnOK.Click
         Me.Hide()
     End Sub
 

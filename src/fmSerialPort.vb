@@ -36,7 +36,7 @@ Public Class fmSerialPort
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnect.Click
+    Private Sub btnConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnect.Click
 
         ' OFF mode is selected first, even when simulation mode blocks the connect.
         Form1.rbtnOFF.Checked = True
@@ -136,7 +136,7 @@ Public Class fmSerialPort
         End If
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Connection state is read only from the status text, and the dialog hides either way.
         If Form1.stConnection.Text = "Not Connected" Then
             MsgBox("No connection to the TCS hardware.  Please make sure the USB cable and the power cable is connected to TCS hardware or run TCS in Simulation mode. ", MsgBoxStyle.Critical)
