@@ -1,4 +1,4 @@
-Imports NCDComponent
+Imports NCD.NCDComponent
 Imports System.IO
 Imports System.IO.Ports
 
