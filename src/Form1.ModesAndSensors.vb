@@ -27,13 +27,13 @@ Partial Public Class Form1
                 ' Rotation happens only when a log already exists. Otherwise no file is created
                 ' here.
                 If IO.File.Exists(fullPath) Then
-                    Dim fullPathBase As String = My.Computer.FileSystem.GetName(fullPath)
+                    Dim LogName As String = My.Computer.FileSystem.GetName(fullPath)
 
                     Dim FP3 As FileStream
 
                     Dim TempFile As String = LSet(fullPath, 3)
 
-                    Dim FullPathBaseTwo As String
+                    Dim ArchiveName As String
 
                     Dim TimeAmendment As String
                     TimeAmendment = DateTime.Now.ToString("MMddyyyyHHmmss")
@@ -41,9 +41,9 @@ Partial Public Class Form1
                     ' The rotated name is Log-MMddyyyyHHmmss.txt in the same folder. RenameFile
                     ' takes a bare name, not a path. Two rotations within one second produce the
                     ' same name, and the rename then throws because the target exists.
-                    FullPathBaseTwo = Replace(fullPathBase, ".txt", "-" & TimeAmendment & ".txt")
+                    ArchiveName = Replace(LogName, ".txt", "-" & TimeAmendment & ".txt")
 
-                    My.Computer.FileSystem.RenameFile(fullPath, FullPathBaseTwo)
+                    My.Computer.FileSystem.RenameFile(fullPath, ArchiveName)
 
                     FP3 = File.Create(fullPath) 'create new log file
                     FP3.Close()

@@ -8,14 +8,14 @@ Public Class LoggingChart
     ''' the first seven. Callers must clear the three series first, or the curves are drawn twice.
     ''' </summary>
     Public Sub GraphLog()
-        Dim DestinationFile As String
+        Dim LogFile As String
         Dim OldFileName As String
-        DestinationFile = "C:\Users\Public\Documents\LORSAZA\Log.txt"
+        LogFile = "C:\Users\Public\Documents\LORSAZA\Log.txt"
 
-        OldFileName = My.Computer.FileSystem.GetName(DestinationFile)
+        OldFileName = My.Computer.FileSystem.GetName(LogFile)
 
         'If the file pointed to doesn't exist, then post a message and exit the sub
-        If Not IO.File.Exists(DestinationFile) Then MsgBox("Log file is missing. Please enable logging on the configuration page.  If logging is enabled and AUTO mode is selected, please try again in a few seconds as the log.txt file has not yet been created.  If in OFF mode, there may be no log, even if Logging is enabled, as the file is only created if AUTO mode is enabled.  Create a new log file by switching from OFF mode to AUTO mode.", MsgBoxStyle.Critical) : Me.Close() : Exit Sub
+        If Not IO.File.Exists(LogFile) Then MsgBox("Log file is missing. Please enable logging on the configuration page.  If logging is enabled and AUTO mode is selected, please try again in a few seconds as the log.txt file has not yet been created.  If in OFF mode, there may be no log, even if Logging is enabled, as the file is only created if AUTO mode is enabled.  Create a new log file by switching from OFF mode to AUTO mode.", MsgBoxStyle.Critical) : Me.Close() : Exit Sub
 
         'Read how many data points are in the file
         Dim sReader As New StreamReader("C:\Users\Public\Documents\LORSAZA\Log.txt")
@@ -26,17 +26,17 @@ Public Class LoggingChart
         sReader.Close()
         numpoints = numpoints - 1
 
-        Dim averagenum As Integer
-        Dim averagedpoints As String
+        Dim secondsLeft As Integer
+        Dim secondsLeftText As String
 
         ' This assumes about one reading every 5 seconds, so 12 readings take 60 seconds. For
         ' example, 4 points gives 60 - 4 * 5 = 40 seconds left to wait.
-        averagenum = 60 - (numpoints * 5)
-        averagedpoints = Str(averagenum)
+        secondsLeft = 60 - (numpoints * 5)
+        secondsLeftText = Str(secondsLeft)
 
         'If there are fewer than 12 data points, then warn the user
         'and give the estimate of how much longer he will have to wait
-        If numpoints < 12 Then MsgBox(numpoints & " data points have been logged. At least 12 are required to dispaly the graph. Be sure Logging is enabled and AUTO mode is selected and wait " & averagedpoints & " seconds and try again. ", MsgBoxStyle.Exclamation) : Me.Visible = False : Timer1.Enabled = False : Me.Close() : Exit Sub
+        If numpoints < 12 Then MsgBox(numpoints & " data points have been logged. At least 12 are required to dispaly the graph. Be sure Logging is enabled and AUTO mode is selected and wait " & secondsLeftText & " seconds and try again. ", MsgBoxStyle.Exclamation) : Me.Visible = False : Timer1.Enabled = False : Me.Close() : Exit Sub
 
         ''Otherwise, enable the timer that periodically refreshes the graph with newly available data which
         'may flow into the log.txt file.
@@ -57,7 +57,7 @@ Public Class LoggingChart
         Chart1.ChartAreas(0).AxisX.IsStartedFromZero = False
 
         'Declare the variables
-        Dim PrimarySetpoint, SecondarySetTemp As Double
+        Dim PrimaryPoint, SecondaryPoint As Double
         Dim AmbientPoint As Double
         Dim PrimarySetText, SecondarySetText As String
         Dim TimeDate As String
@@ -87,7 +87,7 @@ Public Class LoggingChart
         Dim SecondaryPoint1, SecondaryPoint2, SecondaryPoint3, SecondaryPoint4 As Double
         Dim SecondaryPoint5, SecondaryPoint6, SecondaryPoint7 As Double
 
-        Dim filename As Object
+        Dim logStream As Object
         Dim tempdate As Date
 
         ' This outer handler catches failures to create the script object or to open the log, for
@@ -96,7 +96,7 @@ Public Class LoggingChart
             Dim fileSystemObject As Object
             fileSystemObject = CreateObject("Scripting.FileSystemObject")
 
-            filename = fileSystemObject.OpenTextFile("C:\Users\Public\Documents\LORSAZA\Log.txt", 1)
+            logStream = fileSystemObject.OpenTextFile("C:\Users\Public\Documents\LORSAZA\Log.txt", 1)
 
             Try
                 Dim i As Integer
@@ -106,7 +106,7 @@ Public Class LoggingChart
                 ' data!".
                 For i = 0 To 6
                     If i = 0 Then
-                        r7Str = filename.ReadLine
+                        r7Str = logStream.ReadLine
                         r7Array = Split(r7Str, ",")
 
                         ' Fields 4, 5 and 6 hold ambient, primary and secondary. Only their first
@@ -128,7 +128,7 @@ Public Class LoggingChart
 
 
                     If i = 1 Then
-                        r7Str = filename.ReadLine
+                        r7Str = logStream.ReadLine
                         r7Array = Split(r7Str, ",")
 
                         r7Array2 = r7Array(4)
@@ -144,7 +144,7 @@ Public Class LoggingChart
 
                     End If
                     If i = 2 Then
-                        r7Str = filename.ReadLine
+                        r7Str = logStream.ReadLine
                         r7Array = Split(r7Str, ",")
 
                         r7Array2 = r7Array(4)
@@ -159,7 +159,7 @@ Public Class LoggingChart
                         SecondaryPoint3 = CDbl(r7Array2)
                     End If
                     If i = 3 Then
-                        r7Str = filename.ReadLine
+                        r7Str = logStream.ReadLine
                         r7Array = Split(r7Str, ",")
 
                         r7Array2 = r7Array(4)
@@ -175,7 +175,7 @@ Public Class LoggingChart
 
                     End If
                     If i = 4 Then
-                        r7Str = filename.ReadLine
+                        r7Str = logStream.ReadLine
                         r7Array = Split(r7Str, ",")
 
                         r7Array2 = r7Array(4)
@@ -191,7 +191,7 @@ Public Class LoggingChart
 
                     End If
                     If i = 5 Then
-                        r7Str = filename.ReadLine
+                        r7Str = logStream.ReadLine
                         r7Array = Split(r7Str, ",")
 
                         r7Array2 = r7Array(4)
@@ -207,7 +207,7 @@ Public Class LoggingChart
 
                     End If
                     If i = 6 Then
-                        r7Str = filename.ReadLine
+                        r7Str = logStream.ReadLine
                         r7Array = Split(r7Str, ",")
 
                         r7Array2 = r7Array(4)
@@ -226,9 +226,9 @@ Public Class LoggingChart
                 Next i
 
                 'Reading the rest of the log line by line
-                Do Until filename.AtEndOfStream
+                Do Until logStream.AtEndOfStream
 
-                    r7Str = filename.ReadLine
+                    r7Str = logStream.ReadLine
 
                     r7Array = Split(r7Str, ",")
 
@@ -237,12 +237,12 @@ Public Class LoggingChart
                     AmbientPoint = CDbl(r7Array2)
                     r7Array2 = r7Array(5)
                     r7Array2 = Strings.Left(r7Array2, 4)
-                    PrimarySetpoint = CDbl(r7Array2)
+                    PrimaryPoint = CDbl(r7Array2)
                     r7Array2 = r7Array(6)
 
 
                     r7Array2 = Strings.Left(r7Array2, 4)
-                    SecondarySetTemp = CDbl(r7Array2)
+                    SecondaryPoint = CDbl(r7Array2)
 
                     'Using a weighted average of the seven points and assigning that value to the current y-axis coordinate
                     ambienttext = ((AmbientPoint1 + 2 * AmbientPoint2 + 3 * AmbientPoint3 + 4 * AmbientPoint4 + 5 * AmbientPoint5 + 3 * AmbientPoint6 + AmbientPoint7)) / 19
@@ -271,7 +271,7 @@ Public Class LoggingChart
                     PrimaryPoint4 = PrimaryPoint5
                     PrimaryPoint5 = PrimaryPoint6
                     PrimaryPoint6 = PrimaryPoint7
-                    PrimaryPoint7 = PrimarySetpoint
+                    PrimaryPoint7 = PrimaryPoint
 
 
 
@@ -281,7 +281,7 @@ Public Class LoggingChart
                     SecondaryPoint4 = SecondaryPoint5
                     SecondaryPoint5 = SecondaryPoint6
                     SecondaryPoint6 = SecondaryPoint7
-                    SecondaryPoint7 = SecondarySetTemp
+                    SecondaryPoint7 = SecondaryPoint
 
                     'cleans up the text field of the time which immediately follows the Data/Time:  text
                     Dim timee As String
@@ -301,9 +301,9 @@ Public Class LoggingChart
 
                 Loop
 
-                filename.Close()
+                logStream.Close()
             Catch ex As Exception
-                filename.Close()
+                logStream.Close()
                 MsgBox("Not enough data!")
                 Me.Close()
             End Try
@@ -316,32 +316,32 @@ Public Class LoggingChart
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
 
-            Dim DestinationFile As String
+            Dim LogFile As String
             Dim result1 As String
             Dim OldFileName As String
             Dim NewFileName As String
             Dim DiskName As String
-            DestinationFile = "C:\Users\Public\Documents\LORSAZA\Log.txt"
+            LogFile = "C:\Users\Public\Documents\LORSAZA\Log.txt"
 
             ' If the log is missing the form stays open with no message. A failed rename shows
             ' its error.
-            If IO.File.Exists(DestinationFile) Then
-                OldFileName = My.Computer.FileSystem.GetName(DestinationFile)
+            If IO.File.Exists(LogFile) Then
+                OldFileName = My.Computer.FileSystem.GetName(LogFile)
 
-                DiskName = LSet(DestinationFile, 3)
+                DiskName = LSet(LogFile, 3)
 
                 Dim time As String
-                Dim date1 As String
+                Dim stamp As String
 
                 result1 = Now
                 time = Format(TimeOfDay, "HHmmss")
-                date1 = Year(Now) & Strings.Right("0" & Month(Now), 2) & Strings.Right("0" & Now.Day, 2) & time
+                stamp = Year(Now) & Strings.Right("0" & Month(Now), 2) & Strings.Right("0" & Now.Day, 2) & time
 
                 ' RenameFile takes a bare name, so the file stays in the same folder. Log.txt
                 ' becomes Log-<stamp>.txt, and a later run of the logger can create a fresh
                 ' Log.txt.
-                NewFileName = Replace(OldFileName, ".txt", "-" & date1 & ".txt")
-                Call My.Computer.FileSystem.RenameFile(DestinationFile, NewFileName)
+                NewFileName = Replace(OldFileName, ".txt", "-" & stamp & ".txt")
+                Call My.Computer.FileSystem.RenameFile(LogFile, NewFileName)
                 Me.Close()
                 Exit Sub
             End If
