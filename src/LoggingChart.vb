@@ -9,16 +9,13 @@ Public Class LoggingChart
     ''' </summary>
     Public Sub GraphLog()
         Dim LogFile As String
-        Dim OldFileName As String
         LogFile = "C:\Users\Public\Documents\LORSAZA\Log.txt"
-
-        OldFileName = My.Computer.FileSystem.GetName(LogFile)
 
         'If the file pointed to doesn't exist, then post a message and exit the sub
         If Not IO.File.Exists(LogFile) Then MsgBox("Log file is missing. Please enable logging on the configuration page.  If logging is enabled and AUTO mode is selected, please try again in a few seconds as the log.txt file has not yet been created.  If in OFF mode, there may be no log, even if Logging is enabled, as the file is only created if AUTO mode is enabled.  Create a new log file by switching from OFF mode to AUTO mode.", MsgBoxStyle.Critical) : Me.Close() : Exit Sub
 
         'Read how many data points are in the file
-        Dim sReader As New StreamReader("C:\Users\Public\Documents\LORSAZA\Log.txt")
+        Dim sReader As New StreamReader(LogFile)
         ' Each line is assumed to end with a line break. The split then leaves an empty element
         ' after the last one, and that element is subtracted below.
         Dim results() As String = Regex.Split(sReader.ReadToEnd(), Environment.NewLine)
@@ -59,12 +56,7 @@ Public Class LoggingChart
         'Declare the variables
         Dim PrimaryPoint, SecondaryPoint As Double
         Dim AmbientPoint As Double
-        Dim PrimarySetText, SecondarySetText As String
         Dim TimeDate As String
-
-        'Obtains the Setpoints from Form1
-        PrimarySetText = Form1.PrimaryC.Text
-        SecondarySetText = Form1.SecondaryC.Text
 
         'Obtains the time (to the minute) for the x axis
         TimeDate = Format(Now(), "h:mm:tt")
@@ -96,7 +88,7 @@ Public Class LoggingChart
             Dim fileSystemObject As Object
             fileSystemObject = CreateObject("Scripting.FileSystemObject")
 
-            logStream = fileSystemObject.OpenTextFile("C:\Users\Public\Documents\LORSAZA\Log.txt", 1)
+            logStream = fileSystemObject.OpenTextFile(LogFile, 1)
 
             Try
                 Dim i As Integer
@@ -284,12 +276,10 @@ Public Class LoggingChart
                     SecondaryPoint7 = SecondaryPoint
 
                     'cleans up the text field of the time which immediately follows the Data/Time:  text
-                    Dim timee As String
                     ' Field 0 must parse as a date. TimeValue keeps only the time of day, which
                     ' becomes the x label.
                     tempdate = r7Array(0)
-                    timee = TimeValue(tempdate)
-                    TimeDate = timee
+                    TimeDate = TimeValue(tempdate)
 
                     'Assigns the averaged line to the current coordinate in each of the three series
                     'Creates next timepoint by reading the timestamp data put in at smoothing calculations
@@ -317,10 +307,8 @@ Public Class LoggingChart
         Try
 
             Dim LogFile As String
-            Dim result1 As String
             Dim OldFileName As String
             Dim NewFileName As String
-            Dim DiskName As String
             LogFile = "C:\Users\Public\Documents\LORSAZA\Log.txt"
 
             ' If the log is missing the form stays open with no message. A failed rename shows
@@ -328,12 +316,9 @@ Public Class LoggingChart
             If IO.File.Exists(LogFile) Then
                 OldFileName = My.Computer.FileSystem.GetName(LogFile)
 
-                DiskName = LSet(LogFile, 3)
-
                 Dim time As String
                 Dim stamp As String
 
-                result1 = Now
                 time = Format(TimeOfDay, "HHmmss")
                 stamp = Year(Now) & Strings.Right("0" & Month(Now), 2) & Strings.Right("0" & Now.Day, 2) & time
 
