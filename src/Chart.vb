@@ -5,9 +5,6 @@ Public Class Chart
     Private Sub Chart_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Visible = True
         Form1.Timer7.Enabled = True
-        Dim AmbientTemp As String = Form1.AmbientC.Text
-        Dim PrimaryTemp As String = Form1.PrimaryC.Text
-        Dim SecondaryTemp As String = Form1.SecondaryC.Text
         Chart1.Series(0)("LineTension") = ".3"
         Chart1.Series(1)("LineTension") = ".3"
         Chart1.Series(2)("LineTension") = ".3"

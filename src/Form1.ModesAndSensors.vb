@@ -29,10 +29,6 @@ Partial Public Class Form1
                 If IO.File.Exists(fullPath) Then
                     Dim LogName As String = My.Computer.FileSystem.GetName(fullPath)
 
-                    Dim FP3 As FileStream
-
-                    Dim TempFile As String = LSet(fullPath, 3)
-
                     Dim ArchiveName As String
 
                     Dim TimeAmendment As String
@@ -45,8 +41,7 @@ Partial Public Class Form1
 
                     My.Computer.FileSystem.RenameFile(fullPath, ArchiveName)
 
-                    FP3 = File.Create(fullPath) 'create new log file
-                    FP3.Close()
+                    File.Create(fullPath).Close() 'create new log file
                 End If
 
             End If

@@ -20,11 +20,9 @@ Partial Public Class Form1
             ResourceFilePathPrefix = Application.StartupPath + ("\resources\")
         End If
         'to get the com port available in the computer and connect to automatically 
-        Dim CheckBoardFind As String
         Dim ComPort As String
         Dim Ports As String() = Nothing
         Ports = IO.Ports.SerialPort.GetPortNames()
-        CheckBoardFind = Nothing
         Dim value As Integer
         ' DefaultButton2 makes No the default button, so pressing Enter on the dialog exits the
         ' application.

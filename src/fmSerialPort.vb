@@ -10,9 +10,6 @@ Public Class fmSerialPort
     ''' </summary>
     Private Sub fmSerialPort_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim serialPort As New SerialPort
-        Dim numComPort(9) As Integer
-
         Try
             Dim ArrPorts = SerialPort.GetPortNames()
             ' This is plain string order, so COM10 sorts before COM2.
@@ -22,8 +19,6 @@ Public Class fmSerialPort
             ' With no ports the list is empty and this throws, which is the only way the Catch
             ' below is reached.
             cmbPorts.SelectedIndex = 0
-            Dim com As String
-            com = cmbPorts.SelectedItem.ToString
         Catch ex As Exception
             Dim response As MsgBoxResult
             response = MsgBox("No board found. Please check USB connection or Power cable to TCS Hardware. Select Yes to continue or No to exit.", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, "No Board Found")
