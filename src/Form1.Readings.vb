@@ -157,23 +157,15 @@ Partial Public Class Form1
                 Array.Sort(Primaryarray)
                 Array.Sort(Secondaryarray)
 
-                Dim Ambientcount As Integer = Ambientarray.Length
-                Dim Primarycount As Integer = Primaryarray.Length
-                Dim Secondarycount As Integer = Secondaryarray.Length
-
                 ' With 11 samples this is ((11+1)/2)-1 = 5, the sixth of eleven sorted values,
                 ' which is the middle one. An even count would have no single middle index.
                 Dim Ambientmedian As Integer = ((Ambientarray.Length + 1) / 2) - 1
                 Dim Primarymedian As Integer = ((Primaryarray.Length + 1) / 2) - 1
                 Dim Secondarymedian As Integer = ((Secondaryarray.Length + 1) / 2) - 1
 
-                Dim AmbientMedianNumber As Double = (Ambientarray(Ambientmedian))
-                Dim PrimaryMedianNumber As Double = (Primaryarray(Primarymedian))
-                Dim SecondaryMedianNumber As Double = (Secondaryarray(Secondarymedian))
-
-                AJ6 = AmbientMedianNumber
-                PJ6 = PrimaryMedianNumber
-                SJ6 = SecondaryMedianNumber
+                AJ6 = Ambientarray(Ambientmedian)
+                PJ6 = Primaryarray(Primarymedian)
+                SJ6 = Secondaryarray(Secondarymedian)
 
                 ' Calibration offsets are in display degrees, not tenths. They are added as they
                 ' are in Celsius, since 1 degree C equals 1 K, and scaled by 0.5555 in Fahrenheit.
@@ -183,23 +175,20 @@ Partial Public Class Form1
                     KS = SecondaryResult() + nmSecondary
 
                 Else
-                    KA = AmbientResult() + (Convert.ToDouble(nmAmbient) * 0.5555)
-                    KP = PrimaryResult() + (Convert.ToDouble(nmPrimary) * 0.5555)
-                    KS = SecondaryResult() + (Convert.ToDouble(nmSecondary) * 0.5555)
+                    KA = AmbientResult() + (nmAmbient * 0.5555)
+                    KP = PrimaryResult() + (nmPrimary * 0.5555)
+                    KS = SecondaryResult() + (nmSecondary * 0.5555)
                 End If
 
             Else 'simulation mode
 
-                Dim randomOffset As Integer
-
-                randomOffset = Int((1 * Rnd()) + 0.1)
                 Randomize()
 
                 ' Simulated temperatures sit near 301, 300 and 299 K plus up to 1 K of Rnd jitter.
                 ' The offsets are scaled as for the real sensors above.
-                KA = 301 + (Convert.ToDouble(nmAmbient) * If(rbtnCelsius.Checked, 1, 0.5555)) + Rnd()
-                KP = 300 + (Convert.ToDouble(nmPrimary) * If(rbtnCelsius.Checked, 1, 0.5555)) + Rnd()
-                KS = 299 + (Convert.ToDouble(nmSecondary) * If(rbtnCelsius.Checked, 1, 0.5555)) + Rnd()
+                KA = 301 + (nmAmbient * If(rbtnCelsius.Checked, 1, 0.5555)) + Rnd()
+                KP = 300 + (nmPrimary * If(rbtnCelsius.Checked, 1, 0.5555)) + Rnd()
+                KS = 299 + (nmSecondary * If(rbtnCelsius.Checked, 1, 0.5555)) + Rnd()
 
             End If
 
